@@ -14,16 +14,18 @@ Public Class JobTests
 
     <Fact>
     Public Sub GenerateShowsNumbersOneToSevenWithTheirLetters()
-        Dim drawn As New HashSet(Of String)
-        For round = 1 To 20
+        Dim drawn = Enumerable.Range(1, 7).Select(Function(label) New HashSet(Of String)).ToArray()
+        For round = 1 To 100
             Click("Button1")
             Assert.Matches("^[1-7]( [1-7]){6}$", Numbers())
             Dim melody = Numbers().Split(" "c)
             Assert.Equal(String.Join(" ", melody.Select(Function(n) "ABCDEFG"(CInt(n) - 1))), Letters())
-            drawn.UnionWith(melody)
-            Threading.Thread.Sleep(20)
+            For label = 0 To 6
+                drawn(label).Add(melody(label))
+            Next
+            Threading.Thread.Sleep(2)
         Next
-        Assert.Equal(7, drawn.Count)
+        Assert.All(drawn, Sub(numbers) Assert.Equal(7, numbers.Count))
     End Sub
 
     <Fact>
