@@ -1,13 +1,18 @@
 Imports System.IO
+Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>The rules and error paths that Musica's jobs rest on.</summary>
 Public Class RuleTests
     Inherits FormTest
 
-    <Fact>
-    Public Sub FinishedRunPlaysAgainFromItsStart()
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1)>
+    Public Sub FinishedRunPlaysAgainFromItsStart(bank As Integer)
         Click("Button1")
+        CType(Find("ComboBox1"), ComboBox).SelectedIndex = bank
+        ClickLabel("Label18")
         Assert.Equal(Forward, Play("Button2"))
         Assert.Equal(Forward, Play("Button2"))
         Assert.Equal(Backward, Play("Button3"))
