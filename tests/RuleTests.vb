@@ -21,15 +21,22 @@ Public Class RuleTests
 
     <Fact>
     Public Sub CancelWritesNoFileAndChangesNoNumber()
-        Dim file = Path.Combine(Folder, "cancelled.muz")
-        Answer("Button4", file, "Cancel")
-        Assert.False(IO.File.Exists(file))
+        Dim kept = Path.Combine(Folder, "kept.muz")
+        Dim cancelled = Path.Combine(Folder, "cancelled.muz")
+        Click("Button1")
+        Answer("Button4", kept, "Save")
+        Dim saved = File.ReadAllText(kept)
+        ClickLabel("Label16")
+        Answer("Button4", cancelled, "Cancel")
+        Assert.False(File.Exists(cancelled))
+        Assert.Equal(saved, File.ReadAllText(kept))
 
-        IO.File.WriteAllLines(file, {"7", "6", "5", "4", "3", "2", "1", "1", "1"})
-        Answer("Button5", file, "Cancel")
-        Assert.Equal("1 2 3 4 5 6 7", Numbers())
-        Assert.Equal("A B C D E F G", Letters())
-        AssertTempo(3)
+        Answer("Button5", kept, "Open")
+        Click("Button1")
+        Dim shown = Numbers() & Letters()
+        File.WriteAllLines(cancelled, {"7", "6", "5", "4", "3", "2", "1", "1", "1"})
+        Answer("Button5", cancelled, "Cancel")
+        Assert.Equal(shown, Numbers() & Letters())
     End Sub
 
     <Fact>
