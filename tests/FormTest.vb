@@ -45,6 +45,16 @@ Public MustInherit Class FormTest
         Return Form.Controls.Find(name, True)(0)
     End Function
 
+    ''' <summary>The sound bank chosen in ComboBox1: 0 for Tangelo, 1 for Mandarin.</summary>
+    Protected Property SoundBank As Integer
+        Get
+            Return CType(Find("ComboBox1"), ComboBox).SelectedIndex
+        End Get
+        Set(bank As Integer)
+            CType(Find("ComboBox1"), ComboBox).SelectedIndex = bank
+        End Set
+    End Property
+
     Protected Sub Click(button As String)
         CType(Find(button), Button).PerformClick()
     End Sub

@@ -8,7 +8,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub StartsWithFirstSoundBankAtTempoThree()
-        Assert.Equal(0, CType(Find("ComboBox1"), ComboBox).SelectedIndex)
+        Assert.Equal(0, SoundBank)
         AssertTempo(3)
     End Sub
 
@@ -17,8 +17,9 @@ Public Class JobTests
         Dim drawn = Enumerable.Range(1, 7).Select(Function(label) New HashSet(Of String)).ToArray()
         For round = 1 To 100
             Click("Button1")
-            Assert.Matches("^[1-7]( [1-7]){6}$", Numbers())
-            Dim melody = Numbers().Split(" "c)
+            Dim shown = Numbers()
+            Assert.Matches("^[1-7]( [1-7]){6}$", shown)
+            Dim melody = shown.Split(" "c)
             Assert.Equal(String.Join(" ", melody.Select(Function(n) "ABCDEFG"(CInt(n) - 1))), Letters())
             For label = 0 To 6
                 drawn(label).Add(melody(label))
@@ -59,7 +60,7 @@ Public Class JobTests
     <InlineData(1, "A_")>
     Public Sub SoundBankPlaysItsOwnSounds(bank As Integer, sounds As String)
         Open("1", "2", "3", "4", "5", "6", "7", "3", "0")
-        CType(Find("ComboBox1"), ComboBox).SelectedIndex = bank
+        SoundBank = bank
         Dim played = Notes(Sub()
                                Assert.Equal(Forward, Play("Button2"))
                                Assert.Equal(Backward, Play("Button3"))
@@ -77,7 +78,7 @@ Public Class JobTests
     Public Sub SaveOverwritesFileWithMelodyTempoAndSoundBank()
         Click("Button1")
         ClickLabel("Label16")
-        CType(Find("ComboBox1"), ComboBox).SelectedIndex = 1
+        SoundBank = 1
         Dim file = Path.Combine(Folder, "saved.muz")
         IO.File.WriteAllLines(file, Enumerable.Repeat("old", 12))
         Answer("Button4", file, "Save")
@@ -90,6 +91,6 @@ Public Class JobTests
         Assert.Equal("7 6 5 4 3 2 1", Numbers())
         Assert.Equal("G F E D C B A", Letters())
         AssertTempo(1)
-        Assert.Equal(1, CType(Find("ComboBox1"), ComboBox).SelectedIndex)
+        Assert.Equal(1, SoundBank)
     End Sub
 End Class

@@ -11,7 +11,7 @@ Public Class RuleTests
     <InlineData(1)>
     Public Sub FinishedRunPlaysAgainFromItsStart(bank As Integer)
         Click("Button1")
-        CType(Find("ComboBox1"), ComboBox).SelectedIndex = bank
+        SoundBank = bank
         ClickLabel("Label18")
         Assert.Equal(Forward, Play("Button2"))
         Assert.Equal(Forward, Play("Button2"))
