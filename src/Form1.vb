@@ -1446,36 +1446,40 @@ Public Class Form1
             ' ReadLine returns Nothing once the file runs out. A label given Nothing shows empty
             ' text, which plays no note and leaves its letter label unchanged further down.
             OpenFile = My.Computer.FileSystem.OpenTextFileReader(OpenFileDialog1.FileName)
-            Dim Data As String
-            Data = OpenFile.ReadLine
-            Label1.Text = Data
-            Data = OpenFile.ReadLine
-            Label2.Text = Data
-            Data = OpenFile.ReadLine
-            Label3.Text = Data
-            Data = OpenFile.ReadLine
-            Label4.Text = Data
-            Data = OpenFile.ReadLine
-            Label5.Text = Data
-            Data = OpenFile.ReadLine
-            Label6.Text = Data
-            Data = OpenFile.ReadLine
-            Label7.Text = Data
+            ' The Finally block closes the file even when the tempo or sound set line is refused.
+            Try
+                Dim Data As String
+                Data = OpenFile.ReadLine
+                Label1.Text = Data
+                Data = OpenFile.ReadLine
+                Label2.Text = Data
+                Data = OpenFile.ReadLine
+                Label3.Text = Data
+                Data = OpenFile.ReadLine
+                Label4.Text = Data
+                Data = OpenFile.ReadLine
+                Label5.Text = Data
+                Data = OpenFile.ReadLine
+                Label6.Text = Data
+                Data = OpenFile.ReadLine
+                Label7.Text = Data
 
-            Data = OpenFile.ReadLine
-            ' The line is converted to Integer implicitly. A value outside 1 to 4 makes the
-            ' TrackBar raise ArgumentOutOfRangeException; this includes the 0 that a missing line
-            ' (Nothing) converts to. Non-numeric text, including an empty line, fails the
-            ' conversion with InvalidCastException. Assigning Value from code does not raise
-            ' Scroll, so the timers pick up this tempo only in the interval blocks at the end of
-            ' this method.
-            TrackBar1.Value = Data
-            Data = OpenFile.ReadLine
-            ' SelectedIndex accepts -1, 0 or 1 here; any larger number raises
-            ' ArgumentOutOfRangeException. A -1 clears the selection, and the tick handlers then
-            ' neither play nor stop.
-            ComboBox1.SelectedIndex = Data
-            OpenFile.Close()
+                Data = OpenFile.ReadLine
+                ' The line is converted to Integer implicitly. A value outside 1 to 4 makes the
+                ' TrackBar raise ArgumentOutOfRangeException; this includes the 0 that a missing line
+                ' (Nothing) converts to. Non-numeric text, including an empty line, fails the
+                ' conversion with InvalidCastException. Assigning Value from code does not raise
+                ' Scroll, so the timers pick up this tempo only in the interval blocks at the end of
+                ' this method.
+                TrackBar1.Value = Data
+                Data = OpenFile.ReadLine
+                ' SelectedIndex accepts -1, 0 or 1 here; any larger number raises
+                ' ArgumentOutOfRangeException. A -1 clears the selection, and the tick handlers then
+                ' neither play nor stop.
+                ComboBox1.SelectedIndex = Data
+            Finally
+                OpenFile.Close()
+            End Try
         End If
 
         ' The letters are recomputed from the number labels with the same mapping as Button1_Click
