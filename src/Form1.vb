@@ -1428,7 +1428,7 @@ Public Class Form1
             ' Passing False for append overwrites an existing file instead of adding to it. The
             ' labels are written rather than A1..A7, so a melody that was opened and not
             ' regenerated is saved as shown.
-            My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName.ToString, Label1.Text + vbNewLine + Label2.Text + vbNewLine + Label3.Text + vbNewLine + Label4.Text + vbNewLine + Label5.Text + vbNewLine + Label6.Text + vbNewLine + Label7.Text + vbNewLine + CStr(TrackBar1.Value) + vbNewLine + CStr(ComboBox1.SelectedIndex), False)
+            My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, Label1.Text + vbNewLine + Label2.Text + vbNewLine + Label3.Text + vbNewLine + Label4.Text + vbNewLine + Label5.Text + vbNewLine + Label6.Text + vbNewLine + Label7.Text + vbNewLine + CStr(TrackBar1.Value) + vbNewLine + CStr(ComboBox1.SelectedIndex), False)
         End If
     End Sub
 
